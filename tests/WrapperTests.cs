@@ -3,6 +3,8 @@ using AxOposElectronicJournal_CCO;
 using AxOposFiscalPrinter_CCO;
 using Xunit;
 
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 public class WrapperTests
 {
     [Fact]
