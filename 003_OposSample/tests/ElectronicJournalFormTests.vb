@@ -8,7 +8,7 @@ Public Class ElectronicJournalFormTests
         Try
             Using driver As New FormDriver()
                 Dim log = driver.Click(driver.Form.QueryContent)
-                Assert.Empty(log.FindAll(Function(l) l.StartsWith("ERROR")))
+                Assert.Empty(FormDriver.Errors(log))
                 Assert.Contains("CapPrintContent : True", log)
                 Assert.Contains("RetrieveMarkerByDateTime - date - strFrom: 0001300114", log)
                 Assert.Contains("RetrieveMarkerByDateTime - date - strTo: 0004300114", log)

@@ -1,16 +1,12 @@
 Public Class FiscalPrinterFormTests
 
-    Private Shared Function Errors(ByVal log As List(Of String)) As List(Of String)
-        Return log.FindAll(Function(l) l.StartsWith("ERROR"))
-    End Function
-
     <Fact>
     Public Sub FiscalReceiptOnAPlainPrinterComesToItsTotal()
         Using driver As New FormDriver()
             driver.Click(driver.Form.OpenFP)
             Dim log = driver.Click(driver.Form.FiscalReceipt)
             Assert.Contains("Printer is NOT RT model", log)
-            Assert.Empty(Errors(log))
+            Assert.Empty(FormDriver.Errors(log))
             Assert.Equal("GetData - Printer ID: ST99000001", log(log.Count - 1))
             Dim printed = driver.Output.ToString()
             Assert.Contains("FiscalPrinter1: TOTAL 60.00", printed)
@@ -27,7 +23,7 @@ Public Class FiscalPrinterFormTests
             Using driver As New FormDriver()
                 driver.Click(driver.Form.OpenFP)
                 Dim log = driver.Click(driver.Form.FiscalReceipt)
-                Assert.Empty(Errors(log))
+                Assert.Empty(FormDriver.Errors(log))
                 Assert.Contains("RT type : M", log)
                 Assert.Contains("Printer Id: 99MST000001", log)
                 Assert.Contains("Document returnable", log)
@@ -65,7 +61,7 @@ Public Class FiscalPrinterFormTests
             driver.Click(driver.Form.FiscalReceipt)
             Dim log = driver.Click(driver.Form.ZReport)
             driver.Click(driver.Form.ZReport)
-            Assert.Empty(Errors(log))
+            Assert.Empty(FormDriver.Errors(log))
             Assert.Matches("^GetDate: \d{12}$", log(4))
             Dim printed = driver.Output.ToString()
             Assert.Contains("FiscalPrinter1: Z REPORT 0001: RECEIPTS 1, SALES 60.00, RETURNS 0.00, VOIDS 0.00", printed)

@@ -28,6 +28,10 @@ Friend Class FormDriver
         Return added
     End Function
 
+    Public Shared Function Errors(ByVal log As List(Of String)) As List(Of String)
+        Return log.FindAll(Function(l) l.StartsWith("ERROR"))
+    End Function
+
     Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If open IsNot Form Then open.Close()
