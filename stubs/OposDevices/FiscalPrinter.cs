@@ -186,6 +186,9 @@ namespace OposDevices
             public string Key;
             public decimal Amount;
             public bool IsReturn, Returned, Voided;
+
+            /// <summary>A sale that is neither returned nor voided yet.</summary>
+            public bool CanBeReturnedOrVoided { get { return !IsReturn && !Returned && !Voided; } }
         }
 
         public bool DayOpened { get { return lastReceipt > 0; } }
@@ -381,7 +384,7 @@ namespace OposDevices
                     return ReturnOrVoid(pString);
                 case 9205:
                     Document document = pString.Length > 0 ? Find(pString.Substring(1)) : null;
-                    bool can = document != null && !document.IsReturn && !document.Returned && !document.Voided && (pString[0] == '1' || pString[0] == '2');
+                    bool can = document != null && document.CanBeReturnedOrVoided && (pString[0] == '1' || pString[0] == '2');
                     pString = can ? "0" : "1";
                     return Success;
                 case 2050:
@@ -398,7 +401,7 @@ namespace OposDevices
         {
             string[] words = line.Substring(Math.Min(7, line.Length)).Split(' ');
             Document document = words.Length == 5 ? Find(words[4] + words[3] + words[2] + words[1]) : null;
-            if (document == null || document.IsReturn || document.Returned || document.Voided || (words[0] != "REFUND" && words[0] != "VOID")) return Result(Illegal);
+            if (document == null || !document.CanBeReturnedOrVoided || (words[0] != "REFUND" && words[0] != "VOID")) return Result(Illegal);
             Print(line);
             if (words[0] == "REFUND")
             {
