@@ -94,13 +94,28 @@ public class InstallerTests : IDisposable
     }
 
     [Fact]
-    public void UninstallWithoutTheServicesKeyLeavesPathAsItIs()
+    public void UninstallWithoutTheServicesKeyStillTakesTheTargetOutOfPath()
     {
         installer.Install(state);
 
         installer.Uninstall(state);
 
         Assert.False(File.Exists(Path.Combine(common, "SetupPOS.ini")));
-        Assert.Equal(pathBefore + ";" + target, PathValue());
+        Assert.Equal(pathBefore ?? "", PathValue());
+    }
+
+    [Fact]
+    public void InstallAndUninstallKeepTheVariableReferencesInPath()
+    {
+        Environment.SetEnvironmentVariable("SystemRoot", @"C:\Windows");
+        Registry.SetValue(EnvironmentKey, "Path", @"%SystemRoot%\system32", RegistryValueKind.ExpandString);
+        RegistryKey environment = Registry.LocalMachine.OpenSubKey(@"SYSTEM\CurrentControlSet\Control\Session Manager\Environment");
+
+        installer.Install(state);
+        Assert.Equal(@"%SystemRoot%\system32;" + target, environment.GetValue("Path", null, RegistryValueOptions.DoNotExpandEnvironmentNames));
+
+        installer.Uninstall(state);
+        Assert.Equal(@"%SystemRoot%\system32", environment.GetValue("Path", null, RegistryValueOptions.DoNotExpandEnvironmentNames));
+        Assert.Equal(RegistryValueKind.ExpandString, environment.GetValueKind("Path"));
     }
 }

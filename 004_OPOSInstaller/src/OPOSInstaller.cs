@@ -87,8 +87,9 @@ namespace OPOSInstaller
             InstallInfo.Get.AddCopiedFile(fiscalConfigFolder + @"trace.log");
 
             string binPath = InstallInfo.Get.BaseInstallPath;
-            string oldPath = (string)Registry.GetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", null);
-            Registry.SetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", oldPath + (";" + binPath));
+            // Path is read and written unexpanded, so its variable references such as %SystemRoot% stay.
+            string oldPath = (string)Registry.LocalMachine.OpenSubKey(@"SYSTEM\CurrentControlSet\Control\Session Manager\Environment")?.GetValue(@"Path", null, RegistryValueOptions.DoNotExpandEnvironmentNames);
+            Registry.SetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", oldPath + (";" + binPath), RegistryValueKind.ExpandString);
             string check = (string)Registry.GetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", null);
 
             // Save runs last so that every file added above is kept in stateSaver.
@@ -134,19 +135,20 @@ namespace OPOSInstaller
             string strKeyName = @"Software\OLEforRetail\ServiceOPOS";
             try
             {
-                // If this throws, for example because the key is already gone, the Path cleanup
-                // below is skipped as well.
-                Registry.LocalMachine.DeleteSubKeyTree(strKeyName);
+                // A key that is already gone does not stop the Path cleanup below.
+                Registry.LocalMachine.DeleteSubKeyTree(strKeyName, false);
 
                 string binPath = InstallInfo.Get.BaseInstallPath;
-                // The leading ';' matches the exact form that Install appends, so the separator
-                // goes with the folder.
-                binPath = ";" + binPath;
-                string existingPathValues = (string)Registry.GetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", null);
+                // The leading ';' matches the form that Install appends, so the separator goes with
+                // the folder; the trailing one, matched against Path with a ';' added, keeps an
+                // entry that only starts with the folder, such as a subfolder, out of the match.
+                binPath = ";" + binPath + ";";
+                string existingPathValues = (string)Registry.LocalMachine.OpenSubKey(@"SYSTEM\CurrentControlSet\Control\Session Manager\Environment").GetValue(@"Path", null, RegistryValueOptions.DoNotExpandEnvironmentNames) + ";";
                 // IndexOf returns -1 when the entry is absent, so Remove throws and the catch
-                // leaves Path untouched. Only the first match is removed.
-                string checkRemove = existingPathValues.Remove(existingPathValues.IndexOf(binPath), binPath.Length);
-                Registry.SetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", checkRemove);
+                // leaves Path untouched. Only the first match is removed, then the added ';'.
+                string checkRemove = existingPathValues.Remove(existingPathValues.IndexOf(binPath), binPath.Length - 1);
+                checkRemove = checkRemove.Remove(checkRemove.Length - 1);
+                Registry.SetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", checkRemove, RegistryValueKind.ExpandString);
             }
             catch (Exception)
             { }
