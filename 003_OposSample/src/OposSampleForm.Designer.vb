@@ -25,7 +25,7 @@
     Public WithEvents OpenLD As System.Windows.Forms.Button
     Public WithEvents Clear As System.Windows.Forms.Button
     Public WithEvents List1 As System.Windows.Forms.ListBox
-    Public WithEvents Exit_Renamed As System.Windows.Forms.Button
+    Public WithEvents [Exit] As System.Windows.Forms.Button
     Public WithEvents ZReport As System.Windows.Forms.Button
     Public WithEvents NonFiscalReceipt As System.Windows.Forms.Button
     Public WithEvents FiscalReceipt As System.Windows.Forms.Button
@@ -53,7 +53,7 @@
         Me.OpenLD = New System.Windows.Forms.Button
         Me.Clear = New System.Windows.Forms.Button
         Me.List1 = New System.Windows.Forms.ListBox
-        Me.Exit_Renamed = New System.Windows.Forms.Button
+        Me.[Exit] = New System.Windows.Forms.Button
         Me.ZReport = New System.Windows.Forms.Button
         Me.NonFiscalReceipt = New System.Windows.Forms.Button
         Me.FiscalReceipt = New System.Windows.Forms.Button
@@ -176,18 +176,18 @@
         Me.List1.Size = New System.Drawing.Size(449, 134)
         Me.List1.TabIndex = 11
         '
-        'Exit_Renamed
+        'Exit
         '
-        Me.Exit_Renamed.BackColor = System.Drawing.SystemColors.Control
-        Me.Exit_Renamed.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Exit_Renamed.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Exit_Renamed.Location = New System.Drawing.Point(384, 256)
-        Me.Exit_Renamed.Name = "Exit_Renamed"
-        Me.Exit_Renamed.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Exit_Renamed.Size = New System.Drawing.Size(73, 25)
-        Me.Exit_Renamed.TabIndex = 1
-        Me.Exit_Renamed.Text = "Exit"
-        Me.Exit_Renamed.UseVisualStyleBackColor = False
+        Me.[Exit].BackColor = System.Drawing.SystemColors.Control
+        Me.[Exit].Cursor = System.Windows.Forms.Cursors.Default
+        Me.[Exit].ForeColor = System.Drawing.SystemColors.ControlText
+        Me.[Exit].Location = New System.Drawing.Point(384, 256)
+        Me.[Exit].Name = "Exit"
+        Me.[Exit].RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.[Exit].Size = New System.Drawing.Size(73, 25)
+        Me.[Exit].TabIndex = 1
+        Me.[Exit].Text = "Exit"
+        Me.[Exit].UseVisualStyleBackColor = False
         '
         'ZReport
         '
@@ -365,7 +365,7 @@
         Me.Controls.Add(Me.OpenLD)
         Me.Controls.Add(Me.Clear)
         Me.Controls.Add(Me.List1)
-        Me.Controls.Add(Me.Exit_Renamed)
+        Me.Controls.Add(Me.[Exit])
         Me.Controls.Add(Me.ZReport)
         Me.Controls.Add(Me.NonFiscalReceipt)
         Me.Controls.Add(Me.FiscalReceipt)

@@ -586,7 +586,7 @@ Friend Class OposSampleForm
         Dim PrinterId As String
         Dim ZRep As String
         Dim FiscalRec As String
-        Dim Date_Renamed As String
+        Dim PrinterDate As String
 
         List1.Items.Add("<< FISCAL RECEIPT >>")
         List1.Items.Add("Performing ResetPrinter() method")
@@ -679,8 +679,8 @@ Friend Class OposSampleForm
             DispErr(rc)
 
             ' Only the first 8 characters are kept. A shorter reply throws here.
-            Date_Renamed = Data.Substring(0, 8)
-            List1.Items.Add("Date: " & Date_Renamed)
+            PrinterDate = Data.Substring(0, 8)
+            List1.Items.Add("Date: " & PrinterDate)
 
             'Get Z Report, so that I can address VoidDocument
             List1.Items.Add("Performing GetData() method")
@@ -718,7 +718,7 @@ Friend Class OposSampleForm
             ' The leading 1 selects the returnability check; the void check below uses 2 with the
             ' same layout. The parts are joined without separators, so the width of each part
             ' decides where the next one starts.
-            Data = "1" & PrinterId & Date_Renamed & FiscalRec & ZRep
+            Data = "1" & PrinterId & PrinterDate & FiscalRec & ZRep
             List1.Items.Add("strBuff: " & Data)
 
             rc = OPOSFiscalPrinter1.DirectIO(0, 9205, Data)
@@ -742,7 +742,7 @@ Friend Class OposSampleForm
 
             ' The same four values as in the check follow a fixed prefix and the word REFUND, this
             ' time separated by spaces.
-            Data = "0140001" & "REFUND " & ZRep & " " & FiscalRec & " " & Date_Renamed & " " & PrinterId
+            Data = "0140001" & "REFUND " & ZRep & " " & FiscalRec & " " & PrinterDate & " " & PrinterId
             List1.Items.Add("strBuff: " & Data)
 
             rc = OPOSFiscalPrinter1.DirectIO(0, 1078, Data)
@@ -815,7 +815,7 @@ Friend Class OposSampleForm
 
             ' The leading 2 selects the void check. The layout is the same as the returnability
             ' request.
-            Data = "2" & PrinterId & Date_Renamed & FiscalRec & ZRep
+            Data = "2" & PrinterId & PrinterDate & FiscalRec & ZRep
             List1.Items.Add("strBuff: " & Data)
 
             rc = OPOSFiscalPrinter1.DirectIO(0, 9205, Data)
@@ -836,7 +836,7 @@ Friend Class OposSampleForm
             'PRINT AND SEND DOCUMENT TO TXS
             List1.Items.Add("DirectIO (Void document print)")
 
-            Data = "0140001" & "VOID " & ZRep & " " & FiscalRec & " " & Date_Renamed & " " & PrinterId
+            Data = "0140001" & "VOID " & ZRep & " " & FiscalRec & " " & PrinterDate & " " & PrinterId
             List1.Items.Add("strBuff: " & Data)
 
             rc = OPOSFiscalPrinter1.DirectIO(0, 1078, Data)
@@ -1078,7 +1078,7 @@ Friend Class OposSampleForm
     ''' </summary>
     Private Sub ZReport_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ZReport.Click
 
-        Dim Date_Renamed As String
+        Dim PrinterDate As String
 
         List1.Items.Add("<< Z REPORT >>")
         List1.Items.Add("Performing ResetPrinter() method")
@@ -1089,8 +1089,8 @@ Friend Class OposSampleForm
 
         List1.Items.Add("Performing GetDate() method")
 
-        rc = OPOSFiscalPrinter1.GetDate(Date_Renamed)
-        List1.Items.Add("GetDate: " & Date_Renamed)
+        rc = OPOSFiscalPrinter1.GetDate(PrinterDate)
+        List1.Items.Add("GetDate: " & PrinterDate)
         DispErr(rc)
 
         List1.Items.Add("Performing PrintZReport() method")
@@ -1108,7 +1108,7 @@ Friend Class OposSampleForm
     ''' End stops the process at once. FormClosing does not run, and no device is disabled, released
     ''' or closed on this path.
     ''' </summary>
-    Private Sub Exit_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Exit_Renamed.Click
+    Private Sub Exit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles [Exit].Click
         End
     End Sub
 
@@ -1116,19 +1116,19 @@ Friend Class OposSampleForm
     ''' Data is passed by reference and receives the device reply. Pass a variable, not a literal,
     ''' when the reply is needed.
     ''' </summary>
-    Private Sub executeDirectIO(ByVal Command_Renamed As Integer, ByRef Data As String)
+    Private Sub executeDirectIO(ByVal Command As Integer, ByRef Data As String)
         '*******************************************************************************
         '  executeDirectIO
         '
         '  Description: Executes the DirectIO
         '
-        '  Parameters: Command_Renamed - Command to be issued
+        '  Parameters: Command - Command to be issued
         '  Data - Data to be delivered
         '
         '  Return Values: None
         '*******************************************************************************
 
-        rc = OPOSFiscalPrinter1.DirectIO(0, Command_Renamed, Data)
+        rc = OPOSFiscalPrinter1.DirectIO(0, Command, Data)
         DispErr(rc)
     End Sub
 
