@@ -573,11 +573,11 @@ Friend Class OposSampleForm
         Dim j As Integer
         ' These Decimal values are passed to the control's currency parameters.
         Dim Price As Decimal = 1.5D
-        Dim Quantity As Decimal = 1.5D
+        Dim UnitPrice As Decimal = 1.5D
         Dim RefundAmount As Decimal
         Dim Total As Decimal
         Dim AdjustmentAmount As Decimal
-        Dim _3800, _3900 As Decimal
+        Dim PaymentAmount, NotPaidAmount As Decimal
 
         Dim Data As String
 
@@ -596,14 +596,13 @@ Friend Class OposSampleForm
         rc = OPOSFiscalPrinter1.ResetPrinter()
         DispErr(rc)
 
-        ' These amounts feed only the non-RT flow. Total 60 is split into 45 paid (_3800) and 15
-        ' not paid (_3900), and 45 + 15 = 60. The names _3800 and _3900 are just these amounts;
-        ' they are not sent to the 2050 queries.
+        ' These amounts feed only the non-RT flow. Total 60 is split into 45 paid (PaymentAmount)
+        ' and 15 not paid (NotPaidAmount), and 45 + 15 = 60.
         AdjustmentAmount = 0.5D
         RefundAmount = 15
         Total = 60
-        _3800 = 45
-        _3900 = 15
+        PaymentAmount = 45
+        NotPaidAmount = 15
         RTModel = False
 
 
@@ -640,7 +639,7 @@ Friend Class OposSampleForm
 
             List1.Items.Add("Performing PrintRecItem() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article1", Price, 1000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article1", Price, 1000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecTotal() method")
@@ -784,7 +783,7 @@ Friend Class OposSampleForm
 
             List1.Items.Add("Performing PrintRecItem() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article1", Price, 1000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article1", Price, 1000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecTotal() method")
@@ -883,7 +882,7 @@ Friend Class OposSampleForm
 
             ' The third argument is the item quantity, scaled by QuantityDecimalPlaces, which
             ' CheckFP lists. This flow passes 10000, whereas the RT flow passes 1000.
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article1", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article1", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecMessage() method")
@@ -898,7 +897,7 @@ Friend Class OposSampleForm
 
             List1.Items.Add("Performing PrintRecItem() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article2", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article2", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecItemAdjustment() method")
@@ -926,32 +925,32 @@ Friend Class OposSampleForm
 
             List1.Items.Add("Performing PrintRecItem() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article3", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article3", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecItemVoid() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItemVoid("Void Article3", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItemVoid("Void Article3", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecItem() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article4", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article4", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecItemRefund() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItemRefund("Refund Article4", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItemRefund("Refund Article4", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecItemRefundVoid() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItemRefundVoid("Void Refund Article4", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItemRefundVoid("Void Refund Article4", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecItem() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecItem("Article5", Price, 10000, 0, Quantity, "")
+            rc = OPOSFiscalPrinter1.PrintRecItem("Article5", Price, 10000, 0, UnitPrice, "")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecRefund() method")
@@ -1000,12 +999,12 @@ Friend Class OposSampleForm
 
             ' Only 45 of the 60 total is paid. PrintRecNotPaid below adds the remaining 15, so 45
             ' + 15 = 60 covers the full total.
-            rc = OPOSFiscalPrinter1.PrintRecTotal(Total, _3800, "Payment")
+            rc = OPOSFiscalPrinter1.PrintRecTotal(Total, PaymentAmount, "Payment")
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecNotPaid() method")
 
-            rc = OPOSFiscalPrinter1.PrintRecNotPaid("NOT PAID", _3900)
+            rc = OPOSFiscalPrinter1.PrintRecNotPaid("NOT PAID", NotPaidAmount)
             DispErr(rc)
 
             List1.Items.Add("Performing PrintRecMessage() method")
