@@ -17,9 +17,7 @@ namespace AxOposFiscalPrinter_CCO
 		
 		/// <summary>
 		/// This is the typed COM interface of the hosted fiscal printer control, set only in
-		/// AttachInterfaces. Each member of this class tests it for null first. The cast to object
-		/// makes that test a plain reference comparison, so no overloaded operator on the interface
-		/// type is involved.
+		/// AttachInterfaces. Each member of this class tests it for null first.
 		/// </summary>
 		private OposFiscalPrinter_CCO.IOPOSFiscalPrinter ocx = null;
 		
@@ -60,7 +58,7 @@ namespace AxOposFiscalPrinter_CCO
 				// The PropertyGet kind in the exception tells a caller that the read failed
 				// because the OCX was not attached. The setters pass PropertySet, and the methods
 				// pass MethodInvoke.
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenResult", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OpenResult", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.OpenResult;
 			}
 			
@@ -74,13 +72,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BinaryConversion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BinaryConversion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.BinaryConversion;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BinaryConversion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BinaryConversion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.BinaryConversion = value;
 			}
 			
@@ -91,7 +89,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPowerReporting", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPowerReporting", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPowerReporting;
 			}
 			
@@ -102,7 +100,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckHealthText", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckHealthText", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CheckHealthText;
 			}
 			
@@ -113,7 +111,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Claimed", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Claimed", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.Claimed;
 			}
 			
@@ -128,7 +126,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DeviceEnabled;
 			}
 			
@@ -136,7 +134,7 @@ namespace AxOposFiscalPrinter_CCO
 			// assignment to find out.
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceEnabled", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.DeviceEnabled = value;
 			}
 			
@@ -151,13 +149,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FreezeEvents", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FreezeEvents", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.FreezeEvents;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FreezeEvents", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FreezeEvents", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.FreezeEvents = value;
 			}
 			
@@ -168,7 +166,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OutputID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("OutputID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.OutputID;
 			}
 			
@@ -183,13 +181,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PowerNotify", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PowerNotify", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.PowerNotify;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PowerNotify", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PowerNotify", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.PowerNotify = value;
 			}
 			
@@ -200,7 +198,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PowerState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PowerState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.PowerState;
 			}
 			
@@ -215,7 +213,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResultCode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResultCode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ResultCode;
 			}
 			
@@ -229,7 +227,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResultCodeExtended", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResultCodeExtended", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ResultCodeExtended;
 			}
 			
@@ -240,7 +238,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CtlState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CtlState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				// The OCX's State property is exposed here under the name CtlState. Callers of
 				// this wrapper must use CtlState. The DispId stays 24, the same as the OCX member
 				// it reads.
@@ -254,7 +252,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ControlObjectDescription", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ControlObjectDescription", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ControlObjectDescription;
 			}
 			
@@ -265,7 +263,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ControlObjectVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ControlObjectVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ControlObjectVersion;
 			}
 			
@@ -276,7 +274,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ServiceObjectDescription", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ServiceObjectDescription", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ServiceObjectDescription;
 			}
 			
@@ -287,7 +285,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ServiceObjectVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ServiceObjectVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ServiceObjectVersion;
 			}
 			
@@ -298,7 +296,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceDescription", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceDescription", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DeviceDescription;
 			}
 			
@@ -309,7 +307,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceName", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DeviceName", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DeviceName;
 			}
 			
@@ -324,7 +322,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AmountDecimalPlaces", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AmountDecimalPlaces", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.AmountDecimalPlaces;
 			}
 			
@@ -335,13 +333,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AsyncMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AsyncMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.AsyncMode;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AsyncMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AsyncMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.AsyncMode = value;
 			}
 			
@@ -352,7 +350,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAdditionalLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAdditionalLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapAdditionalLines;
 			}
 			
@@ -363,7 +361,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAmountAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAmountAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapAmountAdjustment;
 			}
 			
@@ -374,7 +372,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAmountNotPaid", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAmountNotPaid", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapAmountNotPaid;
 			}
 			
@@ -385,7 +383,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapCheckTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapCheckTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapCheckTotal;
 			}
 			
@@ -396,7 +394,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapCoverSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapCoverSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapCoverSensor;
 			}
 			
@@ -407,7 +405,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapDoubleWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapDoubleWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapDoubleWidth;
 			}
 			
@@ -418,7 +416,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapDuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapDuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapDuplicateReceipt;
 			}
 			
@@ -429,7 +427,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapFixedOutput;
 			}
 			
@@ -440,7 +438,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapHasVatTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapHasVatTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapHasVatTable;
 			}
 			
@@ -451,7 +449,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapIndependentHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapIndependentHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapIndependentHeader;
 			}
 			
@@ -462,7 +460,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapItemList", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapItemList", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapItemList;
 			}
 			
@@ -473,7 +471,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapJrnEmptySensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapJrnEmptySensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapJrnEmptySensor;
 			}
 			
@@ -484,7 +482,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapJrnNearEndSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapJrnNearEndSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapJrnNearEndSensor;
 			}
 			
@@ -495,7 +493,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapJrnPresent", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapJrnPresent", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapJrnPresent;
 			}
 			
@@ -506,7 +504,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapNonFiscalMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapNonFiscalMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapNonFiscalMode;
 			}
 			
@@ -517,7 +515,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapOrderAdjustmentFirst", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapOrderAdjustmentFirst", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapOrderAdjustmentFirst;
 			}
 			
@@ -528,7 +526,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPercentAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPercentAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPercentAdjustment;
 			}
 			
@@ -539,7 +537,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPositiveAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPositiveAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPositiveAdjustment;
 			}
 			
@@ -550,7 +548,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPowerLossReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPowerLossReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPowerLossReport;
 			}
 			
@@ -561,7 +559,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPredefinedPaymentLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPredefinedPaymentLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPredefinedPaymentLines;
 			}
 			
@@ -572,7 +570,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapReceiptNotPaid", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapReceiptNotPaid", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapReceiptNotPaid;
 			}
 			
@@ -583,7 +581,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRecEmptySensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRecEmptySensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapRecEmptySensor;
 			}
 			
@@ -594,7 +592,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRecNearEndSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRecNearEndSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapRecNearEndSensor;
 			}
 			
@@ -605,7 +603,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRecPresent", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRecPresent", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapRecPresent;
 			}
 			
@@ -616,7 +614,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRemainingFiscalMemory", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapRemainingFiscalMemory", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapRemainingFiscalMemory;
 			}
 			
@@ -627,7 +625,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapReservedWord", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapReservedWord", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapReservedWord;
 			}
 			
@@ -638,7 +636,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSetHeader;
 			}
 			
@@ -649,7 +647,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetPOSID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetPOSID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSetPOSID;
 			}
 			
@@ -660,7 +658,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetStoreFiscalID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetStoreFiscalID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSetStoreFiscalID;
 			}
 			
@@ -671,7 +669,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSetTrailer;
 			}
 			
@@ -682,7 +680,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetVatTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetVatTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSetVatTable;
 			}
 			
@@ -693,7 +691,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpEmptySensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpEmptySensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSlpEmptySensor;
 			}
 			
@@ -704,7 +702,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpFiscalDocument", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpFiscalDocument", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSlpFiscalDocument;
 			}
 			
@@ -715,7 +713,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpFullSlip", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpFullSlip", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSlpFullSlip;
 			}
 			
@@ -726,7 +724,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpNearEndSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpNearEndSensor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSlpNearEndSensor;
 			}
 			
@@ -737,7 +735,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpPresent", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpPresent", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSlpPresent;
 			}
 			
@@ -748,7 +746,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpValidation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSlpValidation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSlpValidation;
 			}
 			
@@ -759,7 +757,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSubAmountAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSubAmountAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSubAmountAdjustment;
 			}
 			
@@ -770,7 +768,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSubPercentAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSubPercentAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSubPercentAdjustment;
 			}
 			
@@ -781,7 +779,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSubtotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSubtotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSubtotal;
 			}
 			
@@ -792,7 +790,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapTrainingMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapTrainingMode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapTrainingMode;
 			}
 			
@@ -803,7 +801,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapValidateJournal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapValidateJournal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapValidateJournal;
 			}
 			
@@ -814,7 +812,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapXReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapXReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapXReport;
 			}
 			
@@ -829,13 +827,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CheckTotal;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.CheckTotal = value;
 			}
 			
@@ -846,7 +844,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CountryCode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CountryCode", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CountryCode;
 			}
 			
@@ -857,7 +855,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CoverOpen", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CoverOpen", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CoverOpen;
 			}
 			
@@ -868,7 +866,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DayOpened", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DayOpened", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DayOpened;
 			}
 			
@@ -879,7 +877,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DescriptionLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DescriptionLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DescriptionLength;
 			}
 			
@@ -890,13 +888,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DuplicateReceipt;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.DuplicateReceipt = value;
 			}
 			
@@ -907,7 +905,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorLevel", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorLevel", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ErrorLevel;
 			}
 			
@@ -918,7 +916,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorOutID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorOutID", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ErrorOutID;
 			}
 			
@@ -929,7 +927,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ErrorState;
 			}
 			
@@ -940,7 +938,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ErrorStation;
 			}
 			
@@ -951,7 +949,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorString", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ErrorString", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ErrorString;
 			}
 			
@@ -962,13 +960,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FlagWhenIdle", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FlagWhenIdle", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.FlagWhenIdle;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FlagWhenIdle", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FlagWhenIdle", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.FlagWhenIdle = value;
 			}
 			
@@ -979,7 +977,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("JrnEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("JrnEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.JrnEmpty;
 			}
 			
@@ -990,7 +988,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("JrnNearEnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("JrnNearEnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.JrnNearEnd;
 			}
 			
@@ -1001,7 +999,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MessageLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MessageLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.MessageLength;
 			}
 			
@@ -1012,7 +1010,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NumHeaderLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NumHeaderLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.NumHeaderLines;
 			}
 			
@@ -1023,7 +1021,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NumTrailerLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NumTrailerLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.NumTrailerLines;
 			}
 			
@@ -1034,7 +1032,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NumVatRates", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NumVatRates", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.NumVatRates;
 			}
 			
@@ -1045,7 +1043,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PredefinedPaymentLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PredefinedPaymentLines", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.PredefinedPaymentLines;
 			}
 			
@@ -1056,7 +1054,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrinterState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrinterState", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.PrinterState;
 			}
 			
@@ -1067,7 +1065,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("QuantityDecimalPlaces", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("QuantityDecimalPlaces", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.QuantityDecimalPlaces;
 			}
 			
@@ -1078,7 +1076,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("QuantityLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("QuantityLength", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.QuantityLength;
 			}
 			
@@ -1089,7 +1087,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RecEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RecEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.RecEmpty;
 			}
 			
@@ -1100,7 +1098,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RecNearEnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RecNearEnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.RecNearEnd;
 			}
 			
@@ -1111,7 +1109,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RemainingFiscalMemory", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RemainingFiscalMemory", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.RemainingFiscalMemory;
 			}
 			
@@ -1122,7 +1120,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReservedWord", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReservedWord", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ReservedWord;
 			}
 			
@@ -1136,13 +1134,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlipSelection", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlipSelection", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.SlipSelection;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlipSelection", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlipSelection", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.SlipSelection = value;
 			}
 			
@@ -1153,7 +1151,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlpEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlpEmpty", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.SlpEmpty;
 			}
 			
@@ -1164,7 +1162,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlpNearEnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SlpNearEnd", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.SlpNearEnd;
 			}
 			
@@ -1175,7 +1173,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TrainingModeActive", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TrainingModeActive", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.TrainingModeActive;
 			}
 			
@@ -1190,7 +1188,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ActualCurrency", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ActualCurrency", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ActualCurrency;
 			}
 			
@@ -1205,13 +1203,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.AdditionalHeader;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.AdditionalHeader = value;
 			}
 			
@@ -1226,13 +1224,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.AdditionalTrailer;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AdditionalTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.AdditionalTrailer = value;
 			}
 			
@@ -1243,7 +1241,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAdditionalHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAdditionalHeader", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapAdditionalHeader;
 			}
 			
@@ -1254,7 +1252,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAdditionalTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapAdditionalTrailer", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapAdditionalTrailer;
 			}
 			
@@ -1265,7 +1263,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapChangeDue", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapChangeDue", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapChangeDue;
 			}
 			
@@ -1276,7 +1274,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapEmptyReceiptIsVoidable", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapEmptyReceiptIsVoidable", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapEmptyReceiptIsVoidable;
 			}
 			
@@ -1287,7 +1285,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapFiscalReceiptStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapFiscalReceiptStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapFiscalReceiptStation;
 			}
 			
@@ -1298,7 +1296,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapFiscalReceiptType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapFiscalReceiptType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapFiscalReceiptType;
 			}
 			
@@ -1309,7 +1307,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapMultiContractor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapMultiContractor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapMultiContractor;
 			}
 			
@@ -1320,7 +1318,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapOnlyVoidLastItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapOnlyVoidLastItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapOnlyVoidLastItem;
 			}
 			
@@ -1331,7 +1329,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPackageAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPackageAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPackageAdjustment;
 			}
 			
@@ -1342,7 +1340,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPostPreLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPostPreLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPostPreLine;
 			}
 			
@@ -1353,7 +1351,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetCurrency", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapSetCurrency", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapSetCurrency;
 			}
 			
@@ -1364,7 +1362,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapTotalizerType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapTotalizerType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapTotalizerType;
 			}
 			
@@ -1379,13 +1377,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChangeDue", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChangeDue", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ChangeDue;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChangeDue", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ChangeDue", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.ChangeDue = value;
 			}
 			
@@ -1399,13 +1397,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ContractorId", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ContractorId", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.ContractorId;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ContractorId", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ContractorId", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.ContractorId = value;
 			}
 			
@@ -1416,13 +1414,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DateType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DateType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.DateType;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DateType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DateType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.DateType = value;
 			}
 			
@@ -1437,13 +1435,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.FiscalReceiptStation;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptStation", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.FiscalReceiptStation = value;
 			}
 			
@@ -1458,13 +1456,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.FiscalReceiptType;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FiscalReceiptType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.FiscalReceiptType = value;
 			}
 			
@@ -1475,13 +1473,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MessageType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MessageType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.MessageType;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MessageType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MessageType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.MessageType = value;
 			}
 			
@@ -1495,13 +1493,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PostLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PostLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.PostLine;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PostLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PostLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.PostLine = value;
 			}
 			
@@ -1515,13 +1513,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PreLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PreLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.PreLine;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PreLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PreLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.PreLine = value;
 			}
 			
@@ -1535,13 +1533,13 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TotalizerType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TotalizerType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.TotalizerType;
 			}
 			
 			set
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TotalizerType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("TotalizerType", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
 				ocx.TotalizerType = value;
 			}
 			
@@ -1557,7 +1555,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapStatisticsReporting", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapStatisticsReporting", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapStatisticsReporting;
 			}
 			
@@ -1568,7 +1566,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapUpdateStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapUpdateStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapUpdateStatistics;
 			}
 			
@@ -1579,7 +1577,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapCompareFirmwareVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapCompareFirmwareVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapCompareFirmwareVersion;
 			}
 			
@@ -1590,7 +1588,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapUpdateFirmware", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapUpdateFirmware", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapUpdateFirmware;
 			}
 			
@@ -1601,7 +1599,7 @@ namespace AxOposFiscalPrinter_CCO
 		{
 			get
 			{
-				if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPositiveSubtotalAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
+				if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CapPositiveSubtotalAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
 				return ocx.CapPositiveSubtotalAdjustment;
 			}
 			
@@ -1614,7 +1612,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecCash(decimal amount)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecCash", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecCash", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			// The amount is handed over as decimal exactly as received. No rounding to
 			// AmountDecimalPlaces happens in this wrapper.
 			int rval = ocx.PrintRecCash(amount);
@@ -1629,14 +1627,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecItemFuel(string description, decimal price, int quantity, int vatInfo, decimal unitPrice, string unitName, decimal specialTax, string specialTaxName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemFuel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemFuel", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemFuel(description, price, quantity, vatInfo, unitPrice, unitName, specialTax, specialTaxName);
 			
 			return rval;
 		}
 		public virtual int PrintRecItemFuelVoid(string description, decimal price, int vatInfo, decimal specialTax)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemFuelVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemFuelVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemFuelVoid(description, price, vatInfo, specialTax);
 			
 			return rval;
@@ -1646,7 +1644,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecPackageAdjustment(int adjustmentType, string description, string vatAdjustment)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecPackageAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecPackageAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecPackageAdjustment(adjustmentType, description, vatAdjustment);
 			
 			return rval;
@@ -1656,14 +1654,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecPackageAdjustVoid(int adjustmentType, string vatAdjustment)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecPackageAdjustVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecPackageAdjustVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecPackageAdjustVoid(adjustmentType, vatAdjustment);
 			
 			return rval;
 		}
 		public virtual int PrintRecRefundVoid(string description, decimal amount, int vatInfo)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecRefundVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecRefundVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecRefundVoid(description, amount, vatInfo);
 			
 			return rval;
@@ -1673,14 +1671,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecSubtotalAdjustVoid(int adjustmentType, decimal amount)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecSubtotalAdjustVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecSubtotalAdjustVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			// The result code is returned unchanged, like every other method in this class.
 			int rval = ocx.PrintRecSubtotalAdjustVoid(adjustmentType, amount);
 			return rval;
 		}
 		public virtual int PrintRecTaxID(string taxID)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecTaxID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecTaxID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecTaxID(taxID);
 			
 			return rval;
@@ -1691,7 +1689,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetCurrency(int newCurrency)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetCurrency", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetCurrency", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetCurrency(newCurrency);
 			
 			return rval;
@@ -1702,7 +1700,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int ResetStatistics(string statisticsBuffer)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResetStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResetStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.ResetStatistics(statisticsBuffer);
 			
 			return rval;
@@ -1713,7 +1711,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int RetrieveStatistics(ref string pStatisticsBuffer)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RetrieveStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RetrieveStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.RetrieveStatistics(ref pStatisticsBuffer);
 			
 			return rval;
@@ -1723,7 +1721,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int UpdateStatistics(string statisticsBuffer)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UpdateStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UpdateStatistics", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.UpdateStatistics(statisticsBuffer);
 			
 			return rval;
@@ -1734,7 +1732,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int CompareFirmwareVersion(string firmwareFileName, out int pResult)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CompareFirmwareVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CompareFirmwareVersion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.CompareFirmwareVersion(firmwareFileName, out pResult);
 			
 			return rval;
@@ -1744,35 +1742,35 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int UpdateFirmware(string firmwareFileName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UpdateFirmware", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UpdateFirmware", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.UpdateFirmware(firmwareFileName);
 			
 			return rval;
 		}
 		public virtual int PrintRecItemAdjustmentVoid(int adjustmentType, string description, decimal amount, int vatInfo)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemAdjustmentVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemAdjustmentVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemAdjustmentVoid(adjustmentType, description, amount, vatInfo);
 			
 			return rval;
 		}
 		public virtual int PrintRecItemVoid(string description, decimal price, int quantity, int vatInfo, decimal unitPrice, string unitName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemVoid(description, price, quantity, vatInfo, unitPrice, unitName);
 			
 			return rval;
 		}
 		public virtual int PrintRecItemRefund(string description, decimal amount, int quantity, int vatInfo, decimal unitAmount, string unitName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemRefund", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemRefund", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemRefund(description, amount, quantity, vatInfo, unitAmount, unitName);
 			
 			return rval;
 		}
 		public virtual int PrintRecItemRefundVoid(string description, decimal amount, int quantity, int vatInfo, decimal unitAmount, string unitName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemRefundVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemRefundVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemRefundVoid(description, amount, quantity, vatInfo, unitAmount, unitName);
 			
 			return rval;
@@ -1782,7 +1780,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetStoreFiscalID(string iD)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetStoreFiscalID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetStoreFiscalID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetStoreFiscalID(iD);
 			
 			return rval;
@@ -1793,7 +1791,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetTrailerLine(int lineNumber, string text, bool doubleWidth)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetTrailerLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetTrailerLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetTrailerLine(lineNumber, text, doubleWidth);
 			
 			return rval;
@@ -1804,7 +1802,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetVatTable()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetVatTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetVatTable", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetVatTable();
 			
 			return rval;
@@ -1815,7 +1813,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetVatValue(int vatID, string vatValue)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetVatValue", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetVatValue", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetVatValue(vatID, vatValue);
 			
 			return rval;
@@ -1825,42 +1823,42 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int VerifyItem(string itemName, int vatID)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("VerifyItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("VerifyItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.VerifyItem(itemName, vatID);
 			
 			return rval;
 		}
 		public virtual int EndInsertion()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndInsertion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndInsertion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndInsertion();
 			
 			return rval;
 		}
 		public virtual int EndItemList()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndItemList", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndItemList", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndItemList();
 			
 			return rval;
 		}
 		public virtual int EndNonFiscal()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndNonFiscal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndNonFiscal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndNonFiscal();
 			
 			return rval;
 		}
 		public virtual int EndRemoval()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndRemoval", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndRemoval", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndRemoval();
 			
 			return rval;
 		}
 		public virtual int EndTraining()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndTraining", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndTraining", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndTraining();
 			
 			return rval;
@@ -1871,7 +1869,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int GetData(int dataItem, out int optArgs, out string data)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetData", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetData", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.GetData(dataItem, out optArgs, out data);
 			
 			return rval;
@@ -1882,7 +1880,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int GetDate(out string date)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetDate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.GetDate(out date);
 			
 			return rval;
@@ -1893,7 +1891,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int GetTotalizer(int vatID, int optArgs, out string data)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetTotalizer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetTotalizer", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.GetTotalizer(vatID, optArgs, out data);
 			
 			return rval;
@@ -1904,21 +1902,21 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int GetVatEntry(int vatID, int optArgs, out int vatRate)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetVatEntry", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetVatEntry", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.GetVatEntry(vatID, optArgs, out vatRate);
 			
 			return rval;
 		}
 		public virtual int PrintDuplicateReceipt()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintDuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintDuplicateReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintDuplicateReceipt();
 			
 			return rval;
 		}
 		public virtual int PrintFiscalDocumentLine(string documentLine)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintFiscalDocumentLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintFiscalDocumentLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintFiscalDocumentLine(documentLine);
 			
 			return rval;
@@ -1928,7 +1926,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintFixedOutput(int documentType, int lineNumber, string data)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintFixedOutput(documentType, lineNumber, data);
 			
 			return rval;
@@ -1938,7 +1936,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintNormal(int station, string data)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintNormal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintNormal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintNormal(station, data);
 			
 			return rval;
@@ -1948,14 +1946,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintPeriodicTotalsReport(string date1, string date2)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPeriodicTotalsReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPeriodicTotalsReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintPeriodicTotalsReport(date1, date2);
 			
 			return rval;
 		}
 		public virtual int PrintPowerLossReport()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPowerLossReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintPowerLossReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintPowerLossReport();
 			
 			return rval;
@@ -1966,49 +1964,49 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecItem(string description, decimal price, int quantity, int vatInfo, decimal unitPrice, string unitName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItem(description, price, quantity, vatInfo, unitPrice, unitName);
 			
 			return rval;
 		}
 		public virtual int PrintRecItemAdjustment(int adjustmentType, string description, decimal amount, int vatInfo)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecItemAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecItemAdjustment(adjustmentType, description, amount, vatInfo);
 			
 			return rval;
 		}
 		public virtual int PrintRecMessage(string message)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecMessage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecMessage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecMessage(message);
 			
 			return rval;
 		}
 		public virtual int PrintRecNotPaid(string description, decimal amount)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecNotPaid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecNotPaid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecNotPaid(description, amount);
 			
 			return rval;
 		}
 		public virtual int PrintRecRefund(string description, decimal amount, int vatInfo)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecRefund", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecRefund", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecRefund(description, amount, vatInfo);
 			
 			return rval;
 		}
 		public virtual int PrintRecSubtotal(decimal amount)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecSubtotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecSubtotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecSubtotal(amount);
 			
 			return rval;
 		}
 		public virtual int PrintRecSubtotalAdjustment(int adjustmentType, string description, decimal amount)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecSubtotalAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecSubtotalAdjustment", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecSubtotalAdjustment(adjustmentType, description, amount);
 			
 			return rval;
@@ -2018,14 +2016,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecTotal(decimal total, decimal payment, string description)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecTotal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecTotal(total, payment, description);
 			
 			return rval;
 		}
 		public virtual int PrintRecVoid(string description)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecVoid", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecVoid(description);
 			
 			return rval;
@@ -2037,7 +2035,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintRecVoidItem(string description, decimal amount, int quantity, int adjustmentType, decimal adjustment, int vatInfo)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecVoidItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintRecVoidItem", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintRecVoidItem(description, amount, quantity, adjustmentType, adjustment, vatInfo);
 			
 			return rval;
@@ -2048,28 +2046,28 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int PrintReport(int reportType, string startNum, string endNum)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintReport(reportType, startNum, endNum);
 			
 			return rval;
 		}
 		public virtual int PrintXReport()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintXReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintXReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintXReport();
 			
 			return rval;
 		}
 		public virtual int PrintZReport()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintZReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintZReport", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.PrintZReport();
 			
 			return rval;
 		}
 		public virtual int ResetPrinter()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResetPrinter", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResetPrinter", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.ResetPrinter();
 			
 			return rval;
@@ -2079,7 +2077,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetDate(string date)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetDate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetDate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetDate(date);
 			
 			return rval;
@@ -2090,7 +2088,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetHeaderLine(int lineNumber, string text, bool doubleWidth)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetHeaderLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetHeaderLine", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetHeaderLine(lineNumber, text, doubleWidth);
 			
 			return rval;
@@ -2100,7 +2098,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SetPOSID(string pOSID, string cashierID)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetPOSID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetPOSID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SetPOSID(pOSID, cashierID);
 			
 			return rval;
@@ -2111,7 +2109,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int BeginFiscalDocument(int documentAmount)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginFiscalDocument", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginFiscalDocument", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginFiscalDocument(documentAmount);
 			
 			return rval;
@@ -2121,7 +2119,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int BeginFiscalReceipt(bool printHeader)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginFiscalReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginFiscalReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginFiscalReceipt(printHeader);
 			
 			return rval;
@@ -2131,7 +2129,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int BeginFixedOutput(int station, int documentType)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginFixedOutput(station, documentType);
 			
 			return rval;
@@ -2141,7 +2139,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int BeginInsertion(int timeout)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginInsertion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginInsertion", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginInsertion(timeout);
 			
 			return rval;
@@ -2151,14 +2149,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int BeginItemList(int vatID)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginItemList", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginItemList", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginItemList(vatID);
 			
 			return rval;
 		}
 		public virtual int BeginNonFiscal()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginNonFiscal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginNonFiscal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginNonFiscal();
 			
 			return rval;
@@ -2168,28 +2166,28 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int BeginRemoval(int timeout)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginRemoval", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginRemoval", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginRemoval(timeout);
 			
 			return rval;
 		}
 		public virtual int BeginTraining()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginTraining", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BeginTraining", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.BeginTraining();
 			
 			return rval;
 		}
 		public virtual int ClearError()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClearError", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClearError", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.ClearError();
 			
 			return rval;
 		}
 		public virtual int EndFiscalDocument()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndFiscalDocument", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndFiscalDocument", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndFiscalDocument();
 			
 			return rval;
@@ -2199,14 +2197,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int EndFiscalReceipt(bool printHeader)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndFiscalReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndFiscalReceipt", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndFiscalReceipt(printHeader);
 			
 			return rval;
 		}
 		public virtual int EndFixedOutput()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("EndFixedOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.EndFixedOutput();
 			
 			return rval;
@@ -2217,7 +2215,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int Close()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Close", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Close", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.Close();
 			
 			return rval;
@@ -2229,7 +2227,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int DirectIO(int command, ref int pData, ref string pString)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DirectIO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DirectIO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			// rval is taken before returning, so pData and pString already hold the OCX's output
 			// by the time the result code reaches the caller.
 			int rval = ocx.DirectIO(command, ref pData, ref pString);
@@ -2243,14 +2241,14 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int Open(string deviceName)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Open", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Open", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.Open(deviceName);
 			
 			return rval;
 		}
 		public virtual int ReleaseDevice()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReleaseDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReleaseDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.ReleaseDevice();
 			
 			return rval;
@@ -2260,7 +2258,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual void SODataDummy(int status)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SODataDummy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SODataDummy", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			ocx.SODataDummy(status);
 		}
 		/// <summary>
@@ -2269,7 +2267,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual void SODirectIO(int eventNumber, ref int pData, ref string pString)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SODirectIO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SODirectIO", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			ocx.SODirectIO(eventNumber, ref pData, ref pString);
 		}
 		/// <summary>
@@ -2279,7 +2277,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual void SOError(int resultCode, int resultCodeExtended, int errorLocus, ref int pErrorResponse)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOError", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOError", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			ocx.SOError(resultCode, resultCodeExtended, errorLocus, ref pErrorResponse);
 		}
 		/// <summary>
@@ -2287,7 +2285,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual void SOOutputComplete(int outputID)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOOutputComplete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOOutputComplete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			ocx.SOOutputComplete(outputID);
 		}
 		/// <summary>
@@ -2295,7 +2293,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual void SOStatusUpdate(int data)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOStatusUpdate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOStatusUpdate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			ocx.SOStatusUpdate(data);
 		}
 		/// <summary>
@@ -2303,7 +2301,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int SOProcessID()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOProcessID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SOProcessID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.SOProcessID();
 			
 			return rval;
@@ -2314,7 +2312,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int CheckHealth(int level)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckHealth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckHealth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.CheckHealth(level);
 			
 			return rval;
@@ -2325,7 +2323,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int ClaimDevice(int timeout)
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClaimDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClaimDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.ClaimDevice(timeout);
 			
 			return rval;
@@ -2335,7 +2333,7 @@ namespace AxOposFiscalPrinter_CCO
 		/// </summary>
 		public virtual int ClearOutput()
 		{
-			if ((object) ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClearOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
+			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ClearOutput", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
 			int rval = ocx.ClearOutput();
 			
 			return rval;
