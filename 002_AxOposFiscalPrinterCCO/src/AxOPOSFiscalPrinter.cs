@@ -1776,12 +1776,12 @@ namespace AxOposFiscalPrinter_CCO
 			return rval;
 		}
 		/// <summary>
-		/// The parameter name is kept as given. The value is passed straight to the OCX.
+		/// The value is passed straight to the OCX.
 		/// </summary>
-		public virtual int SetStoreFiscalID(string iD)
+		public virtual int SetStoreFiscalID(string id)
 		{
 			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetStoreFiscalID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
-			int rval = ocx.SetStoreFiscalID(iD);
+			int rval = ocx.SetStoreFiscalID(id);
 			
 			return rval;
 		}
@@ -2096,10 +2096,10 @@ namespace AxOposFiscalPrinter_CCO
 		/// <summary>
 		/// Both identifiers are strings and are forwarded unchanged.
 		/// </summary>
-		public virtual int SetPOSID(string pOSID, string cashierID)
+		public virtual int SetPOSID(string posID, string cashierID)
 		{
 			if (ocx == null) throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SetPOSID", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
-			int rval = ocx.SetPOSID(pOSID, cashierID);
+			int rval = ocx.SetPOSID(posID, cashierID);
 			
 			return rval;
 		}

@@ -120,7 +120,7 @@ namespace OposDevices
         public int PrintRecPackageAdjustVoid(int adjustmentType, string vatAdjustment) { return Result(Illegal); }
         public int PrintRecTaxID(string taxID) { return Result(Illegal); }
         public int SetCurrency(int newCurrency) { return Result(Illegal); }
-        public int SetStoreFiscalID(string iD) { return Result(Illegal); }
+        public int SetStoreFiscalID(string id) { return Result(Illegal); }
         public int SetTrailerLine(int lineNumber, string text, bool doubleWidth) { return Result(Illegal); }
         public int SetVatTable() { return Result(Illegal); }
         public int SetVatValue(int vatID, string vatValue) { return Result(Illegal); }
@@ -152,7 +152,7 @@ namespace OposDevices
         public int PrintXReport() { return Result(Illegal); }
         public int SetDate(string date) { return Result(Illegal); }
         public int SetHeaderLine(int lineNumber, string text, bool doubleWidth) { return Result(Illegal); }
-        public int SetPOSID(string pOSID, string cashierID) { return Result(Illegal); }
+        public int SetPOSID(string posID, string cashierID) { return Result(Illegal); }
         public int BeginFiscalDocument(int documentAmount) { return Result(Illegal); }
         public int BeginFixedOutput(int station, int documentType) { return Result(Illegal); }
         public int BeginInsertion(int timeout) { return Result(Illegal); }

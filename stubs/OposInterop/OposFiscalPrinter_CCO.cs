@@ -146,7 +146,7 @@ namespace OposFiscalPrinter_CCO
         int PrintRecItemVoid(string description, decimal price, int quantity, int vatInfo, decimal unitPrice, string unitName);
         int PrintRecItemRefund(string description, decimal amount, int quantity, int vatInfo, decimal unitAmount, string unitName);
         int PrintRecItemRefundVoid(string description, decimal amount, int quantity, int vatInfo, decimal unitAmount, string unitName);
-        int SetStoreFiscalID(string iD);
+        int SetStoreFiscalID(string id);
         int SetTrailerLine(int lineNumber, string text, bool doubleWidth);
         int SetVatTable();
         int SetVatValue(int vatID, string vatValue);
@@ -182,7 +182,7 @@ namespace OposFiscalPrinter_CCO
         int ResetPrinter();
         int SetDate(string date);
         int SetHeaderLine(int lineNumber, string text, bool doubleWidth);
-        int SetPOSID(string pOSID, string cashierID);
+        int SetPOSID(string posID, string cashierID);
         int BeginFiscalDocument(int documentAmount);
         int BeginFiscalReceipt(bool printHeader);
         int BeginFixedOutput(int station, int documentType);
