@@ -90,7 +90,6 @@ namespace OPOSInstaller
             // Path is read and written unexpanded, so its variable references such as %SystemRoot% stay.
             string oldPath = (string)Registry.LocalMachine.OpenSubKey(@"SYSTEM\CurrentControlSet\Control\Session Manager\Environment")?.GetValue(@"Path", null, RegistryValueOptions.DoNotExpandEnvironmentNames);
             Registry.SetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", oldPath + (";" + binPath), RegistryValueKind.ExpandString);
-            string check = (string)Registry.GetValue(@"HKEY_LOCAL_MACHINE\SYSTEM\CurrentControlSet\Control\Session Manager\Environment", @"Path", null);
 
             // Save runs last so that every file added above is kept in stateSaver.
             InstallInfo.Get.SaveCopiedFiles(stateSaver);
